@@ -40,10 +40,11 @@ Partial Public Class Form1
         ' The brush draws the caption in red first and is then recolored yellow for the fill.
         Dim myBrush As New SolidBrush(Color.Red)
         Dim myPen As New Pen(Color.Blue, 2)
+        Dim myFont As New Font("MS UI Gothic", 12, FontStyle.Bold)
 
         'テキストの表示
         myGra.DrawString("楕円を描画しています", _
-        New Font("MS UI Gothic", 12, FontStyle.Bold), _
+        myFont, _
         myBrush, 50, 25)
 
         '黄色で円内を塗りつぶす
@@ -53,13 +54,21 @@ Partial Public Class Form1
 
         '青色で円を書く
         myGra.DrawEllipse(myPen, 50, 50, 150, 100)
+
+        '描画に使ったオブジェクトを解放
+        myFont.Dispose()
+        myPen.Dispose()
+        myBrush.Dispose()
+        myGra.Dispose()
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         'ピクチャボックスにｂｍｐを読み込む
         Try
             ' Any load failure shows the same message and leaves the current image as it is.
+            Dim oldImage As Image = PictureBox1.Image
             PictureBox1.Image = Image.FromFile("c:\windows\フィッシング.bmp")
+            If Not oldImage Is Nothing Then oldImage.Dispose()		 '前の画像を解放
         Catch
             'エラー時の表示
             MsgBox("「C:\Windows\フィッシング.bmp」が見つかりませんでした。", _
