@@ -21,7 +21,7 @@ Partial Public Class Form1
         '[楕円図]の処理
 
         drawflag = True			 'マウスダウンを有効にする
-        Call GraphicsRedraw()			 's再描画の処理
+        Call GraphicsRedraw()			 '再描画の処理
 
     End Sub
 
@@ -30,7 +30,7 @@ Partial Public Class Form1
             ' Refresh repaints the picture box at once, so the drawing below lands on top of it.
             ' Drawing made with CreateGraphics is not kept and must be redone on every repaint.
             PictureBox1.Refresh()			 '再描画
-            Call GraphicsRedraw()			 's再描画の処理
+            Call GraphicsRedraw()			 '再描画の処理
         End If
     End Sub
 
